@@ -191,6 +191,7 @@ Public Class Form1
         ' not kept.
         Bmp_Field = New Bitmap(2000, 2000)
         g = Graphics.FromImage(Bmp_Field)
+        PanelDraw.Image = Bmp_Field
         FitScroll()
         ClearMatrix()
         BackgroundColor = BackColor
@@ -210,9 +211,8 @@ Public Class Form1
     End Sub
 
     Public Function ClickPoint() As Point
-        ' Converts the screen cursor to panel coordinates by subtracting the form, container and
-        ' panel offsets and the fixed margins 5 and 30.
-        Return New Point(Cursor.Position.X - Me.Location.X - 5 - PanelContainer.Location.X - PanelDraw.Location.X, Cursor.Position.Y - Me.Location.Y - 30 - PanelContainer.Location.Y - PanelDraw.Location.Y)
+        ' Converts the screen cursor to PanelDraw's own coordinates.
+        Return PanelDraw.PointToClient(Cursor.Position)
     End Function
 
     Public Function dist(ByVal a As Point, ByVal b As Point) As Double
@@ -281,8 +281,10 @@ Public Class Form1
                                 If g < 1 Then g = g + n
                             Else
                                 ' Without wrap, u = -1 for the first column is clamped to the
-                                ' unused index-0 border.
+                                ' unused index-0 border, and v = m + 2 for the last to the m + 1
+                                ' border, which stays in the arrays when m is 199.
                                 If u < 0 Then u = 0
+                                If v > Me.m + 1 Then v = Me.m + 1
                             End If
 
 
@@ -926,6 +928,50 @@ Public Class Form1
         PanelDraw.Size = New Point(p2 + 5, p1 + 5)
     End Sub
 
+    ''' <summary>
+    ''' Draws the state a with g: the whole field with its grid when NeedInFullDrawing, else only
+    ''' the cells flagged in edit3. Cells lie where PanelDraw_Click looks for them.
+    ''' </summary>
+    Public Sub OutPut()
+        If NeedInFullDrawing Then ClearField()
+        Dim h As Integer = CInt(Kor34 * d)  ' Висота трикутника, половина висоти шестикутника
+        For i As Integer = 1 To m
+            For j As Integer = 1 To n
+                If NeedInFullDrawing Or edit3(i, j) Then
+                    Dim ps As Point()
+                    Dim cx As Integer, cy As Integer
+                    Select Case type
+                        Case 3
+                            cx = CInt(d * i / 2)
+                            Dim top As Integer = CInt(Kor34 * d * (j - 1))
+                            If (i + j) Mod 2 = 0 Then
+                                ps = {New Point(cx - d2, top), New Point(cx + d2, top), New Point(cx, top + h)}
+                                cy = top + h \ 3
+                            Else
+                                ps = {New Point(cx, top), New Point(cx + d2, top + h), New Point(cx - d2, top + h)}
+                                cy = top + 2 * h \ 3
+                            End If
+                        Case 4
+                            ps = {New Point((i - 1) * d, (j - 1) * d), New Point(i * d, (j - 1) * d), New Point(i * d, j * d), New Point((i - 1) * d, j * d)}
+                            cx = (i - 1) * d + d2
+                            cy = (j - 1) * d + d2
+                        Case Else
+                            cx = CInt(1.5 * d * i)
+                            cy = CInt(Kor3 * d * j)
+                            If i Mod 2 = 1 Then cy = cy - h
+                            ps = {New Point(cx - d, cy), New Point(cx - d2, cy - h), New Point(cx + d2, cy - h), New Point(cx + d, cy), New Point(cx + d2, cy + h), New Point(cx - d2, cy + h)}
+                    End Select
+                    Dim inner As Point() = ps.Clone
+                    center(inner, cx, cy)
+                    If a(i, j) Then g.FillPolygon(FillBrush, inner) Else g.FillPolygon(ClearBrush, inner)
+                    g.DrawPolygon(DrawPen, ps)
+                End If
+            Next
+        Next
+        NeedInFullDrawing = False
+        PanelDraw.Invalidate()
+    End Sub
+
 #End Region
 
 #Region "Розпочати; Закінчити"
@@ -1057,8 +1103,8 @@ Public Class Form1
 
         End If
         PanelDraw.Size = New Point(2000, 2000)
-        ' Afterwards g draws directly on the panel instead of on Bmp_Field.
-        g = PanelDraw.CreateGraphics
+        ' Afterwards g draws on Bmp_Field again, which PanelDraw shows.
+        g = Graphics.FromImage(Bmp_Field)
         FitScroll()
     End Sub
 #Region "Вікна"
