@@ -10,7 +10,8 @@ Public Class Examples
         End If
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
+        ' A click loads the chosen example, also when it is chosen again after a run.
         If ListBox1.SelectedIndex = -1 Then Return
         Form1.LoadFromFile(FileIO.FileSystem.CurrentDirectory + "\Examples\" + ListBox1.SelectedItem)
     End Sub

@@ -105,6 +105,11 @@ Public Class Form1Tests
                 main.Generation()
                 Assert.Equal({New Point(1, 2), New Point(1, 10), New Point(2, 1), New Point(2, 2), New Point(2, 10), New Point(3, 1),
                               New Point(3, 10), New Point(9, 1), New Point(9, 10), New Point(10, 1), New Point(10, 2), New Point(10, 10)}, Live(main))
+                ' Without the torus the last column of the widest field has no neighbours beyond it.
+                menu.CheckBox1.Checked = False
+                LoadLif(main, 3, 199, 3, "1|1|1|1", New Point(199, 2))
+                main.Generation()
+                Assert.Equal(7, main.Population)
             End Sub)
     End Sub
 
@@ -238,6 +243,7 @@ Public Class Form1Tests
                 Assert.Equal({"Glider.rle", "Hexagons.lif", "Triangles.lif"}, list.Items.Cast(Of String)())
                 For Each example As Integer() In {New Integer() {0, 4, 20}, New Integer() {1, 6, 12}, New Integer() {2, 3, 12}}
                     list.SelectedIndex = example(0)
+                    Raise(list, "OnClick", EventArgs.Empty)
                     Assert.Equal({example(1), example(2)}, {main.type, main.m})
                     Assert.Equal(example(2), menu.NumericUpDown3.Value)
                     For k As Integer = 1 To 20
