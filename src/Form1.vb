@@ -469,16 +469,16 @@ Public Class Form1
                                 Dim fj As Integer = j + 1
                                 If fj > Me.m Then fj = fj - Me.m
 
-                                uk = jj - 1 - ii Mod 2
-                                If uk < 1 Then uk = uk + n
-                                Dim fuk As Integer = uk + 3
+                                Dim fu As Integer = jj - 1 - ii Mod 2
+                                If fu < 1 Then fu = fu + n
+                                Dim fuk As Integer = fu + 3
                                 If fuk > n Then fuk = fuk - n
 
                                 If a(fi, jj) = True Then sum = sum + 0.3
                                 If a(fj, jj) = True Then sum = sum + 0.3
 
-                                If a(i, uk) = True Then sum = sum + 0.3
-                                If a(j, uk) = True Then sum = sum + 0.3
+                                If a(i, fu) = True Then sum = sum + 0.3
+                                If a(j, fu) = True Then sum = sum + 0.3
 
                                 If a(i, fuk) = True Then sum = sum + 0.3
                                 If a(j, fuk) = True Then sum = sum + 0.3
@@ -505,15 +505,15 @@ Public Class Form1
 
                                 edit2(ii, jj) = True
 
-                                edit2(ii, jj - 1) = True
-                                edit2(ii, jj + 1) = True
+                                edit2(ii, l) = True
+                                edit2(ii, m) = True
 
-                                edit2(ii - 1, jj) = True
-                                edit2(ii + 1, jj) = True
+                                edit2(i, jj) = True
+                                edit2(j, jj) = True
 
 
-                                edit2(ii - 1, jj + 1 - 2 * (ii Mod 2)) = True
-                                edit2(ii + 1, jj + 1 - 2 * (ii Mod 2)) = True
+                                edit2(i, uk) = True
+                                edit2(j, uk) = True
                             End If
                         End If
 
@@ -657,6 +657,7 @@ Public Class Form1
                 Data.SetDelimiters("|")
                 nowReding = True
                 Dim s As String() = Data.ReadFields
+                Data.Close()
 
                 ' The field order is: type, width, height, survival minimum and maximum, birth
                 ' minimum and maximum, then m·n cells of 0 or 1. The cells are column by column,
@@ -696,7 +697,6 @@ Public Class Form1
                         a(j, k) = (v = 1)
                     Next
                 Next
-                Data.Close()
                 FormMenu.NumericUpDown3.Value = m
                 FormMenu.NumericUpDown4.Value = n
 
@@ -730,6 +730,8 @@ Public Class Form1
         nowReding = True
         StopModelling()
         Dim i As Integer
+        ' Line ends of CR LF or LF alone become a single CR, the one the code below looks for.
+        text = text.Replace(vbCrLf, vbCr).Replace(vbLf, vbCr)
 
         Dim ind As Integer
         Do
@@ -849,9 +851,9 @@ Public Class Form1
                 Next
                 len = 1
             End If
-            ' '$' moves to the next row and back to column 0. The next 'o' then fills column 1.
+            ' '$' moves down len rows and back to column 0. The next 'o' then fills column 1.
             If text(j) = "$" Then
-                y = y + 1
+                y = y + len
                 x = 0
                 len = 1
 
@@ -1028,6 +1030,7 @@ Public Class Form1
     Private Sub КолірФонаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles КолірФонаToolStripMenuItem.Click
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             BackgroundColor = ColorDialog1.Color
+            ClearBrush.Dispose()
             ClearBrush = New SolidBrush(BackgroundColor)
         End If
         g.Clear(BackgroundColor)
@@ -1041,6 +1044,7 @@ Public Class Form1
 
             GridColor = ColorDialog1.Color
             NeedInFullDrawing = True
+            DrawPen.Dispose()
             DrawPen = New Pen(GridColor)
             OutPut()
         End If
@@ -1050,6 +1054,7 @@ Public Class Form1
     Private Sub КолірОрганізмівToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles КолірОрганізмівToolStripMenuItem.Click
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             CellColor = ColorDialog1.Color
+            FillBrush.Dispose()
             FillBrush = New SolidBrush(CellColor)
             NeedInFullDrawing = True
             OutPut()
@@ -1086,6 +1091,7 @@ Public Class Form1
             ' The image is drawn into a temporary bitmap the size of the panel. Extensions other
             ' than .bmp, .jpg and .png save nothing.
             Dim bmp As Bitmap = New Bitmap(PanelDraw.Width, PanelDraw.Height)
+            g.Dispose()
             g = Graphics.FromImage(bmp)
             g.Clear(BackgroundColor)
             NeedInFullDrawing = True
@@ -1100,10 +1106,13 @@ Public Class Form1
             ElseIf Exttt = ".png" Then
                 bmp.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Png)
             End If
+            g.Dispose()
+            bmp.Dispose()
 
         End If
         PanelDraw.Size = New Point(2000, 2000)
         ' Afterwards g draws on Bmp_Field again, which PanelDraw shows.
+        g.Dispose()
         g = Graphics.FromImage(Bmp_Field)
         FitScroll()
     End Sub

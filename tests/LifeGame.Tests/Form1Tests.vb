@@ -116,6 +116,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub Generation_Hexagons_CountNearAndFarNeighbours()
         Run(Sub(main, menu)
+                Dim inner As List(Of Point) = Nothing
                 LoadLif(main, 6, 10, 10, "1|1|1|1", New Point(5, 5))
                 main.Generation()
                 Assert.Equal({New Point(4, 4), New Point(4, 5), New Point(5, 4), New Point(5, 6), New Point(6, 4), New Point(6, 5)}, Live(main))
@@ -123,6 +124,15 @@ Public Class Form1Tests
                 LoadLif(main, 6, 10, 10, "1|1|1|1", New Point(1, 1))
                 main.Generation()
                 Assert.Equal({New Point(1, 2), New Point(1, 10), New Point(2, 1), New Point(2, 10), New Point(10, 1), New Point(10, 10)}, Live(main))
+                ' The torus looks the same from every cell: three generations from (1, 8) are those from (5, 5), shifted.
+                For Each start As Point In {New Point(5, 5), New Point(1, 8)}
+                    LoadLif(main, 6, 10, 10, "1|2|1|1", start)
+                    main.Generation()
+                    main.Generation()
+                    main.Generation()
+                    If start.X = 5 Then inner = Live(main).Select(Function(p) New Point((p.X + 5) Mod 10 + 1, (p.Y + 2) Mod 10 + 1)).OrderBy(Function(p) p.X).ThenBy(Function(p) p.Y).ToList
+                Next
+                Assert.Equal(inner, Live(main))
                 ' Birth only with no live neighbour at all: the near and the far ring (0.3 each) stay empty.
                 menu.CheckBox1.Checked = False
                 menu.CheckBox2.Checked = True
@@ -233,6 +243,9 @@ Public Class Form1Tests
                 Assert.Equal({199, 2}, {main.m, main.n})
                 Assert.Equal({2.0, 3.0, 3.0, 3.0}, {main.aliveMin, main.aliveMax, main.appearMin, main.appearMax})
                 Assert.Equal({New Point(1, 1)}, Live(main))
+                ' Lines may end with a bare line feed, and a count before '$' skips that many rows.
+                main.Decoding("#C lf" & vbLf & "x = 3, y = 4" & vbLf & "o2$2bo!" & vbLf)
+                Assert.Equal({New Point(1, 1), New Point(3, 3)}, Live(main))
             End Sub)
     End Sub
 
