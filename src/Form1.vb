@@ -15,7 +15,7 @@ Public Class Form1
 
 
     '  Константи
-    Private Const Kor34 As Double = 0.86602503784439 '(\/3)/2
+    Private Const Kor34 As Double = 0.866025403784439 '(\/3)/2
     Private Const Kor2 As Double = 1.4142135623731 ' \/2
     Private Const Kor3 As Double = 1.73205080756888 ' \/3
     'параметри автомату
@@ -89,14 +89,14 @@ Public Class Form1
                         ' triangle height of that centre.
                         If (i + j) Mod 2 = 0 Then
                             x = CInt(d * i / 2)
-                            y = CInt(d * ((j - 2 / 3) * (Math.Sqrt(3) / 2)))
+                            y = CInt(d * ((j - 2 / 3) * Kor34))
                             dxdy = New Point(x, y)
                         Else
                             x = CInt(d * i / 2)
-                            y = CInt(d * ((j - 1 / 3) * (Math.Sqrt(3) / 2)))
+                            y = CInt(d * ((j - 1 / 3) * Kor34))
                             dxdy = New Point(x, y)
                         End If
-                        If dist(dxdy, cp) < d * (Math.Sqrt(3) / 2) / 3 Then
+                        If dist(dxdy, cp) < d * Kor34 / 3 Then
                             a(i, j) = Not a(i, j)
                             edit3(i, j) = True
                             If a(i, j) = True Then
@@ -130,10 +130,10 @@ Public Class Form1
                         ' Hexagon centre: x = 1.5·d·i, y = √3·d·j, with odd columns raised by half
                         ' a hexagon height. For example d = 15, i = 2, j = 1 gives (45, 26).
                         x = CInt(1.5 * d * i)
-                        y = CInt(Math.Sqrt(3) * d * j)
-                        If i Mod 2 = 1 Then y = CInt(y - d * Math.Sqrt(3 / 4))
+                        y = CInt(Kor3 * d * j)
+                        If i Mod 2 = 1 Then y = CInt(y - d * Kor34)
                         Dim dxdy As Point = New Point(x, y)
-                        If dist(dxdy, cp) < d * (Math.Sqrt(3) / 2) Then
+                        If dist(dxdy, cp) < d * Kor34 Then
                             a(i, j) = Not a(i, j)
                             edit3(i, j) = True
                             If a(i, j) = True Then
