@@ -735,13 +735,13 @@ Public Class Form1
 
         Dim ind As Integer
         Do
-            ' Comment lines are removed from the last '#' backwards. Characters are deleted until
-            ' one whose hash code is 851981, and then that character is removed as well.
+            ' Comment lines are removed from the last '#' backwards. Characters are deleted up to
+            ' the CR that ends the line, and then that CR is removed as well.
             ind = text.LastIndexOf("#")
             If ind > -1 Then
                 Do
                     text = text.Remove(ind, 1)
-                Loop While Not text(ind).GetHashCode = 851981
+                Loop While Not text(ind) = vbCr
                 text = text.Remove(ind, 1)
             End If
         Loop While Not ind = -1
@@ -750,12 +750,11 @@ Public Class Form1
         i = text.LastIndexOf("!")
         text = text.Remove(i, text.Length - i)
 
-        ' The header is the text before the first character with that hash code. The pattern body
-        ' is what follows it.
+        ' The header is the text before the first CR. The pattern body is what follows it.
         i = -1
         Do
             i = i + 1
-        Loop While Not text(i).GetHashCode = 851981
+        Loop While Not text(i) = vbCr
         Dim s As String = text.Remove(i, text.Length - i)
         text = text.Remove(0, i + 1)
 
