@@ -180,7 +180,7 @@ Public Class Form1
                 Generation()
                 OutPut()
                 If Population = 0 Then
-                    MsgBox("Колонія самознищилася", )
+                    MsgBox("Колонія самознищилася")
                 End If
         End Select
     End Sub
@@ -251,7 +251,7 @@ Public Class Form1
                     ' Only cells flagged in edit1 are re-evaluated. Every cell that changes marks
                     ' itself and its neighbours in edit2, which becomes edit1 for the next
                     ' generation, so still regions cost nothing.
-                    For jj As Integer = 1 To n ' cjij = i, j - поточна клітина циклу
+                    For jj As Integer = 1 To n ' ij, jj = i, j - поточна клітина циклу
                         If edit1(ij, jj) = True Then
                             Dim i As Integer = ij - 1
                             Dim j As Integer = ij + 1
@@ -586,7 +586,7 @@ Public Class Form1
             StopModelling()
             OutPut()
 
-            MsgBox("Колонія самознищилася", )
+            MsgBox("Колонія самознищилася")
         End If
     End Sub
 
@@ -1096,13 +1096,13 @@ Public Class Form1
             NeedInFullDrawing = True
             OutPut()
 
-            Dim Exttt As String = Microsoft.VisualBasic.FileIO.FileSystem.GetFileInfo(SaveFileDialog2.FileName).Extension
+            Dim Extension As String = Microsoft.VisualBasic.FileIO.FileSystem.GetFileInfo(SaveFileDialog2.FileName).Extension
 
-            If Exttt = ".bmp" Then
+            If Extension = ".bmp" Then
                 bmp.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Bmp)
-            ElseIf Exttt = ".jpg" Then
+            ElseIf Extension = ".jpg" Then
                 bmp.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Jpeg)
-            ElseIf Exttt = ".png" Then
+            ElseIf Extension = ".png" Then
                 bmp.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Png)
             End If
             g.Dispose()
